@@ -90,18 +90,21 @@ Partial Class frmSubnet
         'txtIP1
         '
         Me.txtIP1.Location = New System.Drawing.Point(62, 2)
+        Me.txtIP1.MaxLength = 3
         Me.txtIP1.Size = New System.Drawing.Size(32, 22)
         Me.txtIP1.Text = ""
         '
         'txtIP2
         '
         Me.txtIP2.Location = New System.Drawing.Point(96, 2)
+        Me.txtIP2.MaxLength = 3
         Me.txtIP2.Size = New System.Drawing.Size(32, 22)
         Me.txtIP2.Text = ""
         '
         'txtIP3
         '
         Me.txtIP3.Location = New System.Drawing.Point(130, 2)
+        Me.txtIP3.MaxLength = 3
         Me.txtIP3.Size = New System.Drawing.Size(32, 22)
         Me.txtIP3.Text = ""
         '
@@ -244,6 +247,7 @@ Partial Class frmSubnet
         'txtIP0
         '
         Me.txtIP0.Location = New System.Drawing.Point(28, 2)
+        Me.txtIP0.MaxLength = 3
         Me.txtIP0.Size = New System.Drawing.Size(32, 22)
         Me.txtIP0.Text = ""
         '

@@ -32,6 +32,15 @@ Public Class FrmSubnetTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ThreeDigitFirstOctetGivesClassWithoutLeavingTheField()
+        Using frm As frmSubnet = Entered(0)
+            frm.txtIP0.Focus()
+            frm.txtIP0.Text = "192"
+            Assert.Equal("C", frm.lblNetClass.Text)
+        End Using
+    End Sub
+
     <Theory>
     <InlineData(2, "255.192.000.000", "2", "4194302", "8388604", "10")>
     <InlineData(4, "255.255.240.000", "14", "4094", "57316", "172", "16")>
