@@ -339,7 +339,7 @@ Public Class frmSubnet
         End Try
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem4.Click
         Try
             butnum = 1
             Panel3.Visible = True
@@ -574,7 +574,7 @@ Public Class frmSubnet
 
     End Sub
 
-    Private Sub MenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem4.Click
+    Private Sub MenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
             butnum = 1
             Panel3.Visible = True

@@ -76,6 +76,18 @@ Public Class FrmSubnetTests
     End Sub
 
     <Fact>
+    Public Sub HelpContentsAfterAnErrorShowsTheRangesOnce()
+        Using frm As frmSubnet = Entered(3, "192", "168", "1")
+            frm.txtSubNum.Text = "2"
+            frm.txtHost.Text = "40"
+            frm.MenuItem4.PerformClick()
+            Assert.Equal("Select a Subnet Number (1 to 6) and Host Number (1 to 30)", frm.TextBox1.Text)
+            frm.MenuItem4.PerformClick()
+            Assert.StartsWith(" MxCalc - Subnet Calculator", frm.TextBox1.Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ResetClearsEveryField()
         Using frm As frmSubnet = Entered(3, "192", "168", "1")
             frm.txtSubNum.Text = "2"
