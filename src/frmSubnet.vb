@@ -328,12 +328,12 @@ Public Class frmSubnet
                 lngSubNumID = txtSubNum.Text
                 If lngSubNumID >= 1 AndAlso lngSubNumID <= CLng(lblNumSubs.Text) Then
                     lblHostIP.Text = ""
+                    ' Recomputes the host address so that it follows the new subnet number.
+                    If txtHost.Text <> "" Then txtHost_TextChanged(sender, e)
                 Else
                     msg = 5
                     lblHostIP.Text = "Error (Subnet Number)( 1 to " & NumofSubnets & ")"
                 End If
-                ' Recomputes the host address so that it follows the new subnet number.
-                If txtHost.Text <> "" Then txtHost_TextChanged(sender, e)
             End If
         Catch
         End Try

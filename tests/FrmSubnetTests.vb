@@ -76,6 +76,18 @@ Public Class FrmSubnetTests
     End Sub
 
     <Fact>
+    Public Sub SubnetNumberOutOfRangeGivesErrorThoughAHostNumberIsThere()
+        Using frm As frmSubnet = Entered(3, "192", "168", "1")
+            frm.txtSubNum.Text = "2"
+            frm.txtHost.Text = "5"
+            frm.txtSubNum.Text = "9"
+            Assert.Equal("Error (Subnet Number)( 1 to 6)", frm.lblHostIP.Text)
+            frm.txtSubNum.Text = "3"
+            Assert.Equal("192.168.1.101", frm.lblHostIP.Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub HelpContentsAfterAnErrorShowsTheRangesOnce()
         Using frm As frmSubnet = Entered(3, "192", "168", "1")
             frm.txtSubNum.Text = "2"
