@@ -206,6 +206,15 @@ Public Class frmSubnet
             Dim tmpCnt As Integer
             tmpCnt = PossBorrowBits
             cboBorrowBits.Items.Clear()
+            ' The old choice of bits is gone, so the results that came from it go too.
+            lblsubnet.Text = ""
+            lblNumSubs.Text = ""
+            lblHosts.Text = ""
+            lblTotalHosts.Text = ""
+            txtSubNum.Text = ""
+            txtHost.Text = ""
+            txtSubNum.Enabled = False
+            txtHost.Enabled = False
             cboBorrowBits.Text = "Please Select..."
             ' Adds PossBorrowBits down to 2. One bit is never offered.
             Do Until tmpCnt = 1
@@ -295,6 +304,12 @@ Public Class frmSubnet
                 ' the general description.
                 msg = 5
                 lblHostIP.Text = "Error (Host Number)( 1 to " & NumofHostsPerSub & ")"
+                Exit Sub
+            End If
+            ' A subnet number out of range keeps its error; an empty or non-numeric one throws
+            ' here, before any octet is written.
+            If CLng(txtSubNum.Text) < 1 OrElse CLng(txtSubNum.Text) > CLng(lblNumSubs.Text) Then
+                txtSubNum_TextChanged(sender, e)
                 Exit Sub
             End If
             ' Writes the octets the class keeps, each followed by a dot. The sub-calculations then

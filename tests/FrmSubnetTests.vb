@@ -82,8 +82,24 @@ Public Class FrmSubnetTests
             frm.txtHost.Text = "5"
             frm.txtSubNum.Text = "9"
             Assert.Equal("Error (Subnet Number)( 1 to 6)", frm.lblHostIP.Text)
+            frm.txtHost.Text = "6"
+            Assert.Equal("Error (Subnet Number)( 1 to 6)", frm.lblHostIP.Text)
             frm.txtSubNum.Text = "3"
-            Assert.Equal("192.168.1.101", frm.lblHostIP.Text)
+            Assert.Equal("192.168.1.102", frm.lblHostIP.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FirstOctetOfAnotherClassClearsTheResultsOfTheOldBits()
+        Using frm As frmSubnet = Entered(3, "192", "168", "1")
+            frm.txtSubNum.Text = "2"
+            frm.txtHost.Text = "5"
+            frm.txtIP0.Focus()
+            frm.txtIP0.Text = "10"
+            frm.txtIP1.Focus()
+            Assert.Equal("A", frm.lblNetClass.Text)
+            Assert.Equal("", frm.lblsubnet.Text & frm.lblNumSubs.Text & frm.txtSubNum.Text & frm.lblHostIP.Text)
+            Assert.False(frm.txtHost.Enabled)
         End Using
     End Sub
 
