@@ -358,7 +358,7 @@ Public Class frmSubnet
         Try
             butnum = 1
             Panel3.Visible = True
-            If CDbl(msg) = 5 Then
+            If msg = 5 Then
                 TextBox1.Text = "Select a Subnet Number (1 to " & NumofSubnets & ") and Host Number (1 to " & NumofHostsPerSub & ")"
                 msg = 0
             Else
@@ -547,7 +547,7 @@ Public Class frmSubnet
     Private Sub Form1_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Deactivate
         ' Leaving this form ends the application unless the flag was set by opening the About
         ' form.
-        If CDbl(butnum1) = 0 Then Application.Exit()
+        If butnum1 = 0 Then Application.Exit()
     End Sub
 
     Private Sub Form1_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
