@@ -503,7 +503,7 @@ Public Class frmSubnet
     Private Sub txtIP1_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtIP1.LostFocus
         Try
             If Len(txtIP1.Text) > 0 Then
-                If Len(txtIP1.Text) = Len(txtIP1.Text) And IsValidAddress(CInt(txtIP1.Text)) Then
+                If IsValidAddress(CInt(txtIP1.Text)) Then
                     txtIP2.Focus()
                 End If
             End If
@@ -514,7 +514,7 @@ Public Class frmSubnet
     Private Sub txtIP2_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtIP2.LostFocus
         Try
             If Len(txtIP2.Text) > 0 Then
-                If Len(txtIP2.Text) = Len(txtIP2.Text) And IsValidAddress(CInt(txtIP2.Text)) Then
+                If IsValidAddress(CInt(txtIP2.Text)) Then
                     txtIP3.Focus()
                 End If
             End If
@@ -525,7 +525,7 @@ Public Class frmSubnet
     Private Sub txtIP3_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtIP3.LostFocus
         Try
             If Len(txtIP3.Text) > 0 Then
-                If Len(txtIP3.Text) = Len(txtIP3.Text) And IsValidAddress(CInt(txtIP3.Text)) Then
+                If IsValidAddress(CInt(txtIP3.Text)) Then
                     cboBorrowBits.Focus()
                 End If
             End If
