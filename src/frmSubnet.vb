@@ -86,7 +86,6 @@ Public Class frmSubnet
     Private Function ASubHostCalc(ByVal PossibleBorrowBits As Integer, ByVal BorrowedBits As Integer, ByVal SubNetNumber As Long, ByVal HostNumber As Long) As String
         Try
             Dim tmpbin As String
-            Dim x As String
             Dim OctetA As String
             Dim OctetB As String
             Dim OctetC As String
@@ -95,9 +94,7 @@ Public Class frmSubnet
 
             ' The width equals the host bits (HostMult - BorrowedBits), because PossBorrowBits is
             ' always HostMult - 2.
-            x = Dec2Bin(HostNumber, PossibleBorrowBits - BorrowedBits + 2)
-
-            tmpbin = tmpbin + x
+            tmpbin = tmpbin + Dec2Bin(HostNumber, PossibleBorrowBits - BorrowedBits + 2)
 
             ' The combined string is 24 bits here, so each third is one 8-bit octet.
             OctetA = Microsoft.VisualBasic.Left(tmpbin, Len(tmpbin) / 3)
@@ -235,15 +232,12 @@ Public Class frmSubnet
     Private Function BSubHostCalc(ByVal PossibleBorrowBits As Integer, ByVal BorrowedBits As Integer, ByVal SubNetNumber As Long, ByVal HostNumber As Long) As String
         Try
             Dim tmpbin As String
-            Dim x As String
             Dim OctetA As String
             Dim OctetB As String
 
             tmpbin = Dec2Bin(SubNetNumber, BorrowedBits)
 
-            x = Dec2Bin(HostNumber, PossibleBorrowBits - BorrowedBits + 2)
-
-            tmpbin = tmpbin + x
+            tmpbin = tmpbin + Dec2Bin(HostNumber, PossibleBorrowBits - BorrowedBits + 2)
 
             OctetA = Bin2Dec(Microsoft.VisualBasic.Left(tmpbin, Len(tmpbin) / 2))
             OctetB = Bin2Dec(Microsoft.VisualBasic.Right(tmpbin, Len(tmpbin) / 2))
